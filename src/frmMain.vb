@@ -282,7 +282,9 @@ Public Class frmMain
         Try
             OpenBox = BoxPath
 
-            ConStr = "Data Source=" & OpenBox
+            ' Synchronous=Full (SQLite's own default) makes Open read the file, so a missing or
+            ' wrong password throws here.
+            ConStr = "Data Source=" & OpenBox & ";Synchronous=Full"
 
             Dim con As New SQLiteConnection(ConStr)
 
