@@ -33,12 +33,13 @@ Public Module UI
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        t.Join()
+        If Not t.Join(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("A dialog was left unanswered.")
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
-    ''' <summary>Shows the main window as the program does at start.</summary>
-    Public Function Start() As frmMain
+    ''' <summary>Shows the main window as the program does at start, with the box given on the command line.</summary>
+    Public Function Start(Optional box As String = "") As frmMain
+        OpenBox = box
         Dim main As New frmMain
         main.Show()
         Application.DoEvents()
@@ -48,15 +49,17 @@ Public Module UI
     ''' <summary>Answers the modal dialogs that the next calls show, one step each, in order.</summary>
     Public Sub Answer(ParamArray steps() As Action(Of Form))
         Dim left As New Queue(Of Action(Of Form))(steps)
-        Dim last As Form = Nothing
+        Dim answered As Form = Nothing
         Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
-                                If last IsNot Nothing AndAlso last.Visible Then Exit Sub
-                                last = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                If last Is Nothing Then Exit Sub
-                                Dim message = last.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                Shown.Add(If(message Is Nothing, last.Text, message.GetValue(last)))
-                                left.Dequeue()(last)
+                                ' A dialog that has its answer stays visible until its loop ends.
+                                Dim dlg = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso f IsNot answered)
+                                If dlg Is Nothing Then Exit Sub
+                                answered = dlg
+                                AddHandler dlg.VisibleChanged, Sub() answered = Nothing
+                                Dim message = dlg.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                Shown.Add(If(message Is Nothing, dlg.Text, message.GetValue(dlg)))
+                                left.Dequeue()(dlg)
                                 If left.Count = 0 Then tm.Dispose()
                             End Sub
         tm.Start()
@@ -73,6 +76,32 @@ Public Module UI
                    All(dlg).First(Function(c) TypeOf c Is TextBox OrElse c.GetType Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = text
                    Press(button)(dlg)
                End Sub
+    End Function
+
+    ''' <summary>Makes a box file as CreateNewBox does, with a note for each title (its text is the title too).</summary>
+    Public Function MakeBox(name As String, password As String, ParamArray titles() As String) As String
+        Dim box = Path.Combine(Folder, name)
+        SQLiteConnection.CreateFile(box)
+        Using con As New SQLiteConnection("Data Source=" & box)
+            con.Open()
+            If password <> "" Then con.ChangePassword(password)
+            Using cmd = con.CreateCommand()
+                cmd.CommandText = "Create table Info(InfoID INTEGER PRIMARY KEY AUTOINCREMENT, Title VARCHAR(200), Info TEXT)"
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "insert into Info(Title, Info) values(@t, @t)"
+                cmd.Parameters.Add("@t", DbType.String)
+                For Each title In titles
+                    cmd.Parameters(0).Value = title
+                    cmd.ExecuteNonQuery()
+                Next
+            End Using
+        End Using
+        Return box
+    End Function
+
+    ''' <summary>The titles that the main window lists, in order.</summary>
+    Public Function Titles(main As frmMain) As String
+        Return String.Join(",", main.lvInfo.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
     End Function
 
     ''' <summary>The notes in a box file, read apart from the program; throws when the password is wrong.</summary>
@@ -96,7 +125,7 @@ Public Module UI
         Raise(c, "KeyDown", New KeyEventArgs(keys))
     End Sub
 
-    Private Function All(c As Control) As IEnumerable(Of Control)
+    Public Function All(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
     End Function
 End Module
