@@ -1,7 +1,3 @@
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
-Imports System.Threading
-
 ''' <summary>
 ''' Runs a test as the program runs its forms: on an STA thread of its own, with no box open, in a
 ''' fresh folder that stands for the user's application data (where the last box is recorded); and
