@@ -30,6 +30,7 @@ Public Module UI
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
         If Not t.Join(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("A dialog was left unanswered.")
+        Directory.Delete(Folder, True)
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
