@@ -156,6 +156,7 @@ Public Class JobTests
                 main.btnBold.PerformClick()
                 Key(main.txtInfo, Keys.Control Or Keys.I)
                 main.cmbFontSize.SelectedItem = "14"
+                main.cmbFont.SelectedIndex = 0
                 Answer(Sub(dlg)
                            Raise(All(dlg).First(Function(c) c.GetType.Name = "SmallColorControl"), "Click", EventArgs.Empty)
                            Press("OK")(dlg)
@@ -171,6 +172,7 @@ Public Class JobTests
                 Dim font = main.txtInfo.SelectionFont
                 Assert.True(font.Bold AndAlso font.Italic AndAlso Not font.Underline)
                 Assert.Equal(14, font.SizeInPoints)
+                Assert.Equal(main.cmbFont.Items(0), font.Name)
                 Assert.NotEqual(Drawing.Color.Black.ToArgb, color.ToArgb)
                 Assert.Equal(color.ToArgb, main.txtInfo.SelectionColor.ToArgb)
             End Sub)
