@@ -500,8 +500,8 @@ Public Class frmMain
         lvInfo.Columns(0).Width = lvInfo.ClientSize.Width
 
         ' 250 matches pbAd's height; for a 658-pixel container the splitter goes to 658 - 250 - 7
-        ' = 401.
-        SplitContainer4.SplitterDistance = SplitContainer4.Height - 250 - 7
+        ' = 401. A container too short for that (a minimized or short window) leaves it where it is.
+        If SplitContainer4.Height - 250 - 7 >= SplitContainer4.Panel1MinSize Then SplitContainer4.SplitterDistance = SplitContainer4.Height - 250 - 7
 
         ' Centres the start panel; the Double result is rounded when assigned to Left and Top.
         Panel1.Left = (Me.Width - Panel1.Width) / 2

@@ -39,6 +39,9 @@ Public Class JobTests
                 Dim main = Start()
                 Assert.Equal(box, OpenBox)
                 Assert.Equal("One", Titles(main))
+                main.Height = 200
+                main.Height = 800
+                Assert.Equal(main.SplitContainer4.Height - 250 - 7, main.SplitContainer4.SplitterDistance)
             End Sub)
     End Sub
 
