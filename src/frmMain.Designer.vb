@@ -29,7 +29,7 @@ Partial Class frmMain
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.NewBoxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenBoxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.CloneBoxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CloseBoxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BoxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -100,7 +100,7 @@ Partial Class frmMain
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewBoxToolStripMenuItem, Me.OpenBoxToolStripMenuItem, Me.CloneBoxToolStripMenuItem, Me.ToolStripSeparator1, Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewBoxToolStripMenuItem, Me.OpenBoxToolStripMenuItem, Me.CloseBoxToolStripMenuItem, Me.ToolStripSeparator1, Me.ExitToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileToolStripMenuItem.Text = "&File"
@@ -121,13 +121,13 @@ Partial Class frmMain
         Me.OpenBoxToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
         Me.OpenBoxToolStripMenuItem.Text = "&Open Box..."
         '
-        'CloneBoxToolStripMenuItem
+        'CloseBoxToolStripMenuItem
         '
-        Me.CloneBoxToolStripMenuItem.Image = My.Resources.Resources.cancel
-        Me.CloneBoxToolStripMenuItem.Name = "CloneBoxToolStripMenuItem"
-        Me.CloneBoxToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F4), System.Windows.Forms.Keys)
-        Me.CloneBoxToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
-        Me.CloneBoxToolStripMenuItem.Text = "&Close Box"
+        Me.CloseBoxToolStripMenuItem.Image = My.Resources.Resources.cancel
+        Me.CloseBoxToolStripMenuItem.Name = "CloseBoxToolStripMenuItem"
+        Me.CloseBoxToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F4), System.Windows.Forms.Keys)
+        Me.CloseBoxToolStripMenuItem.Size = New System.Drawing.Size(177, 22)
+        Me.CloseBoxToolStripMenuItem.Text = "&Close Box"
         '
         'ToolStripSeparator1
         '
@@ -602,7 +602,7 @@ Partial Class frmMain
     Friend WithEvents NewBoxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenBoxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents CloneBoxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseBoxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BoxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ChangePasswordToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

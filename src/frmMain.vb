@@ -34,7 +34,7 @@ Public Class frmMain
 
         BoxToolStripMenuItem.Visible = False
 
-        CloneBoxToolStripMenuItem.Enabled = False
+        CloseBoxToolStripMenuItem.Enabled = False
 
         'populate font
         Dim ifc As New System.Drawing.Text.InstalledFontCollection
@@ -147,7 +147,7 @@ Public Class frmMain
 
         BoxToolStripMenuItem.Visible = True
 
-        CloneBoxToolStripMenuItem.Enabled = True
+        CloseBoxToolStripMenuItem.Enabled = True
 
         ' Every rebuild, including a search, marks the editor as having nothing to save.
         btnSave.Enabled = False
@@ -223,7 +223,7 @@ Public Class frmMain
         OpenExistingBox()
     End Sub
 
-    Private Sub CloneBoxToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloneBoxToolStripMenuItem.Click
+    Private Sub CloseBoxToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseBoxToolStripMenuItem.Click
         CloseBox()
     End Sub
 
@@ -239,7 +239,7 @@ Public Class frmMain
 
         Me.Text = "Landaren InfoBox"
 
-        CloneBoxToolStripMenuItem.Enabled = False
+        CloseBoxToolStripMenuItem.Enabled = False
 
         CreateNewInfo()
     End Sub

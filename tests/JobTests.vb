@@ -185,7 +185,7 @@ Public Class JobTests
     Public Sub CloseBox_ShowsTheStartPanelWithNoBoxOpen()
         Run(Sub()
                 Dim main = Start(MakeBox("close.box", "", "One"))
-                main.CloneBoxToolStripMenuItem.PerformClick()
+                main.CloseBoxToolStripMenuItem.PerformClick()
                 Assert.True(main.Panel1.Visible)
                 Assert.False(main.SplitContainer1.Visible)
                 Assert.Equal("", OpenBox)
