@@ -402,7 +402,7 @@ Public Class frmMain
         CreateNewInfo()
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSave.Click
+    Private Sub mnuSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSave.Click
         SaveInfo()
     End Sub
 
@@ -582,7 +582,7 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
+    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         Process.Start("http://www.vendor.example/Products/InfoBox/HowTo.aspx?o=InfoBox")
     End Sub
 
@@ -739,7 +739,7 @@ Public Class frmMain
         MyDialog.Dispose()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         If Not txtFind.Text.Trim = "" And Not txtFind.Text = "Find..." Then
             Search = txtFind.Text.Trim
             ReadBox()
@@ -756,7 +756,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         LoadAd()
     End Sub
 
