@@ -14,8 +14,8 @@ Public Class frmMain
 
     Private AdLink As String
 
-    Private Flag As Boolean
-    Private Flag1 As Boolean
+    Private ClearingPlaceholder As Boolean
+    Private FillingFonts As Boolean
     Private myReader As StringReader
 
     ''' <summary>
@@ -39,14 +39,14 @@ Public Class frmMain
         'populate font
         Dim ifc As New System.Drawing.Text.InstalledFontCollection
         Dim myFonts As FontFamily() = ifc.Families
-        ' Flag1 stays True while the font list fills, so selecting "Arial" below makes
+        ' FillingFonts stays True while the font list fills, so selecting "Arial" below makes
         ' cmbFont_SelectedIndexChanged return early instead of restyling txtInfo.
-        Flag1 = True
+        FillingFonts = True
         For Each thisFont As FontFamily In myFonts
             cmbFont.Items.Add(thisFont.Name)
         Next
         cmbFont.SelectedItem = "Arial"
-        Flag1 = False
+        FillingFonts = False
 
         LoadAd()
 
@@ -544,11 +544,11 @@ Public Class frmMain
 
     Private Sub txtFind_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFind.GotFocus
         If txtFind.Text.Trim = "Find..." Then
-            ' Flag stops the removal of the placeholder from being taken as a cleared search and
-            ' reloading the list.
-            Flag = True
+            ' ClearingPlaceholder stops the removal of the placeholder from being taken as a cleared
+            ' search and reloading the list.
+            ClearingPlaceholder = True
             txtFind.Text = ""
-            Flag = False
+            ClearingPlaceholder = False
         End If
     End Sub
 
@@ -573,7 +573,7 @@ Public Class frmMain
     End Sub
 
     Private Sub txtFind_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFind.TextChanged
-        If Flag = True Then Exit Sub
+        If ClearingPlaceholder = True Then Exit Sub
 
         ' An empty box means no search; btnClearSearch and Escape both depend on this.
         If txtFind.Text.Trim = "" Then
@@ -675,7 +675,7 @@ Public Class frmMain
         On Error Resume Next
 
         ' Skips the change made while the font list is being filled on load.
-        If Flag1 = True Then Exit Sub
+        If FillingFonts = True Then Exit Sub
 
         Dim BoldStyle As Integer = 0
 
@@ -704,7 +704,7 @@ Public Class frmMain
 
         ' A size that is not a number makes CSng fail; the error is skipped and the font is left
         ' as it was.
-        If Flag1 = True Then Exit Sub
+        If FillingFonts = True Then Exit Sub
 
         Dim BoldStyle As Integer = 0
 
