@@ -591,27 +591,26 @@ Public Class frmMain
         ' no style is applied.
         On Error Resume Next
 
-        ' Style values are the FontStyle flags: Bold 1, Italic 2, Underline 4. Bold plus underline
-        ' gives 5. Each button flips only its own flag and keeps the other two; Strikeout is
-        ' dropped.
+        ' Style values are the FontStyle flags Bold, Italic and Underline, added together. Each
+        ' button flips only its own flag and keeps the other two; Strikeout is dropped.
         Dim BoldStyle As Integer
 
         If txtInfo.SelectionFont.Bold = True Then
             BoldStyle = 0
         Else
-            BoldStyle = 1
+            BoldStyle = FontStyle.Bold
         End If
 
         Dim ItalicStyle As Integer = 0
 
         If txtInfo.SelectionFont.Italic = True Then
-            ItalicStyle = 2
+            ItalicStyle = FontStyle.Italic
         End If
 
         Dim UnderlineStyle As Integer = 0
 
         If txtInfo.SelectionFont.Underline = True Then
-            UnderlineStyle = 4
+            UnderlineStyle = FontStyle.Underline
         End If
 
         txtInfo.SelectionFont = (New Font(txtInfo.SelectionFont, BoldStyle + ItalicStyle + UnderlineStyle))
@@ -624,7 +623,7 @@ Public Class frmMain
         Dim BoldStyle As Integer = 0
 
         If txtInfo.SelectionFont.Bold = True Then
-            BoldStyle = 1
+            BoldStyle = FontStyle.Bold
         End If
 
         Dim ItalicStyle As Integer
@@ -632,13 +631,13 @@ Public Class frmMain
 
             ItalicStyle = 0
         Else
-            ItalicStyle = 2
+            ItalicStyle = FontStyle.Italic
         End If
 
         Dim UnderlineStyle As Integer = 0
 
         If txtInfo.SelectionFont.Underline = True Then
-            UnderlineStyle = 4
+            UnderlineStyle = FontStyle.Underline
         End If
 
         txtInfo.SelectionFont = (New Font(txtInfo.SelectionFont, BoldStyle + ItalicStyle + UnderlineStyle))
@@ -650,13 +649,13 @@ Public Class frmMain
         Dim BoldStyle As Integer = 0
 
         If txtInfo.SelectionFont.Bold = True Then
-            BoldStyle = 1
+            BoldStyle = FontStyle.Bold
         End If
 
         Dim ItalicStyle As Integer = 0
 
         If txtInfo.SelectionFont.Italic = True Then
-            ItalicStyle = 2
+            ItalicStyle = FontStyle.Italic
         End If
 
         Dim UnderlineStyle As Integer
@@ -664,7 +663,7 @@ Public Class frmMain
         If txtInfo.SelectionFont.Underline = True Then
             UnderlineStyle = 0
         Else
-            UnderlineStyle = 4
+            UnderlineStyle = FontStyle.Underline
 
         End If
 
@@ -680,18 +679,18 @@ Public Class frmMain
         Dim BoldStyle As Integer = 0
 
         If txtInfo.SelectionFont.Bold = True Then
-            BoldStyle = 1
+            BoldStyle = FontStyle.Bold
         End If
 
         Dim ItalicStyle As Integer = 0
         If txtInfo.SelectionFont.Italic = True Then
-            ItalicStyle = 2
+            ItalicStyle = FontStyle.Italic
         End If
 
         Dim UnderlineStyle As Integer = 0
 
         If txtInfo.SelectionFont.Underline = True Then
-            UnderlineStyle = 4
+            UnderlineStyle = FontStyle.Underline
         End If
 
         ' Changes only the family; size and bold, italic and underline carry over.
@@ -709,19 +708,19 @@ Public Class frmMain
         Dim BoldStyle As Integer = 0
 
         If txtInfo.SelectionFont.Bold = True Then
-            BoldStyle = 1
+            BoldStyle = FontStyle.Bold
         End If
 
         Dim ItalicStyle As Integer = 0
 
         If txtInfo.SelectionFont.Italic = True Then
-            ItalicStyle = 2
+            ItalicStyle = FontStyle.Italic
         End If
 
         Dim UnderlineStyle As Integer = 0
 
         If txtInfo.SelectionFont.Underline = True Then
-            UnderlineStyle = 4
+            UnderlineStyle = FontStyle.Underline
         End If
 
         txtInfo.SelectionFont = (New Font(txtInfo.SelectionFont.FontFamily, CSng(cmbFontSize.Text), BoldStyle + ItalicStyle + UnderlineStyle, GraphicsUnit.Point))
